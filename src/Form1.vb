@@ -26,12 +26,12 @@ Public Class Form1
         End If
         'read file
         Try
-            n = 0
+            n = 1
             s = sr.ReadLine()
             h(n) = Double.Parse(s)
             While Not s Is Nothing
                 s = sr.ReadLine()
-                h(n) = Double.Parse(s)
+                h(n + 1) = Double.Parse(s)
                 n = n + 1
             End While
         Catch ex As Exception
@@ -135,10 +135,10 @@ Public Class Form1
         '模式1   x軸比率X1軸，線段頭小於n，連續線段
         'n<x軸
         For vPtv = 2 To vPicW
-            If (vXt * (vPtv - 1) < n) Then
+            If (vXt * vPtv <= n) Then
                 vPts = vPtv + 1
-                vXs = d(vPtv)
-                vPtt = d(vXt * (vPtv - 1))
+                vXs = d(vXt * (vPtv - 1))
+                vPtt = d(vXt * vPtv)
                 g1.DrawLine(pen, vPtv, vXs, vPts, vPtt)
 
             End If
@@ -184,7 +184,7 @@ Public Class Form1
             ' Finally closes the file.
             While Not s Is Nothing
                 s = sr.ReadLine()
-                h(n) = Double.Parse(s)
+                h(n + 1) = Double.Parse(s)
                 n = n + 1
             End While
         Catch ex As Exception
@@ -258,13 +258,13 @@ Public Class Form1
             ' Skip the adjustment when the three samples around the extreme are nearly in line, so
             ' the division by cm stays bounded.
             If (Math.Abs(cm) > 0.000001) Then
-                Hmax = Hmax - cb * cb / (2 * cm)
+                Hmax = Hmax - cb * cb / (4 * cm)
             End If
             'correct the trough
             dm = 0.5 * (h(n2 - 1) - 2 * h(n2) + h(n2 + 1))
             db = 0.5 * (h(n2 + 1) - h(n2 - 1))
             If (Math.Abs(dm) > 0.000001) Then
-                Hmin = Hmin - db * db / (2 * dm)
+                Hmin = Hmin - db * db / (4 * dm)
             End If
             hs(i) = Hmax - Hmin
         Next
@@ -349,7 +349,7 @@ Public Class Form1
         MaxH.Text = " "
         EndP.Text = ""
         SampleTime.Text = ""
-        StartP.Text = "0"
+        StartP.Text = "1"
         LineH.Text = "27"
         T1_10.Text = ""
         MeanH.Text = ""
