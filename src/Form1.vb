@@ -11,7 +11,7 @@ Public Class Form1
         Dim s As String
         Dim d(20001) As Double
         Dim maxd As Double
-        Dim h(200001) As Double
+        Dim h(20001) As Double
         'get file name
         fname = FileName.Text
         'get title line number
@@ -42,6 +42,7 @@ Public Class Form1
 
         '---------------------畫圖
         '宣告繪圖工具-----------------------
+        If g1 IsNot Nothing Then g1.Dispose()
         g1 = PictureBox1.CreateGraphics()
         '定義位置尺寸變數------------------
         Dim vPicH, vPicW As Integer '畫框的高度,寬度
@@ -116,15 +117,15 @@ Public Class Form1
         Next
         '資料與座標數的比例判斷與模擬
         Dim vTn As Double  'y軸數量=x軸數量/x軸畫面寬度(vTime/vPicW)
-        ' Samples per pixel. vXt keeps its whole part, with a minimum of 1. For 3500 samples over
-        ' 1000 pixels, vTn is 3.5 and vXt is 3.
+        ' Samples per pixel, with a minimum of 1, so the labels' scale fits the trace. For 3500
+        ' samples over 1000 pixels, vTn and vXt are 3.5.
         vTn = vTime / vPicW
         If vTn > 1 Then
             If (vTn - Int(vTn) = 0) Then
                 vXt = Int(vTn)
             End If
             If (vTn - Int(vTn)) <> 0 Then
-                vXt = Int(vTn)
+                vXt = vTn
             End If
         End If
         If vTn <= 1 Then

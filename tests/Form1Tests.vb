@@ -57,14 +57,21 @@ Public Class Form1Tests
             Dim box = form.Controls("PictureBox1")
             Using shot As New Bitmap(box.Width, box.Height), g = Graphics.FromImage(shot)
                 g.CopyFromScreen(box.PointToScreen(Point.Empty), Point.Empty, shot.Size)
-                Dim widest = 0
+                Dim widest = 0, last = 0
                 For x = 0 To shot.Width - 1
                     Dim column = x
                     Dim blue = Enumerable.Range(0, shot.Height).Where(Function(y) shot.GetPixel(column, y).ToArgb() = Color.Blue.ToArgb()).ToList()
                     If blue.Count > 0 Then widest = Math.Max(widest, blue.Max() - blue.Min())
+                    If blue.Count > 0 Then last = x
                 Next
                 Assert.InRange(widest, 1, 40)
+                ' The labels give 3500 samples to the width, so the last sample falls at 3456/3500 of it.
+                Assert.InRange(last, 3456 * box.Width \ 3500 - 3, 3456 * box.Width \ 3500 + 3)
             End Using
+            ' Past the 20000 that the form names, reading stops where Button2's does.
+            form.Controls("FileName").Text = Record(Enumerable.Repeat("1", 20100))
+            Click(form, "Button1")
+            Assert.Equal("20001", form.Controls("DataN").Text)
         End Using
     End Sub
 
