@@ -58,7 +58,7 @@ Public Class Form1
         vYsN = CInt(vPicH / 2)
 
         '定義功能
-        Dim vXs, vPts As Integer '時間的x座標數，筆數
+        Dim vYs, vPts As Integer '第一點的y座標，第二點的x座標
         Dim vXt As Double
         Dim vPtv, vi, vk As Integer
         Dim vStr As String             'x軸放標籤時轉字串
@@ -138,9 +138,9 @@ Public Class Form1
         For vPtv = 2 To vPicW
             If (vXt * vPtv <= n) Then
                 vPts = vPtv + 1
-                vXs = d(vXt * (vPtv - 1))
+                vYs = d(vXt * (vPtv - 1))
                 vPtt = d(vXt * vPtv)
-                g1.DrawLine(pen, vPtv, vXs, vPts, vPtt)
+                g1.DrawLine(pen, vPtv, vYs, vPts, vPtt)
 
             End If
         Next
