@@ -158,8 +158,8 @@ Public Class Form1
         Dim pz(20001) As Integer
         Dim k, k1, k2, n1, n2, n3, nt As Integer
         Dim Hm, Tm, vH1_10, vT1_10, vH1_3, vT1_3, Hmean, Tmean, Wmean, SampleT As Double
-        Dim t0, t1, m1, m2 As Double
-        Dim x1, t2, cm, cb As Double
+        Dim t0, t1, m2 As Double
+        Dim t2, cm, cb As Double
         Dim Hmax, Hmin, dm, db As Double
 
         fname = FileName.Text
@@ -200,8 +200,7 @@ Public Class Form1
         ' h(1) to h(1000).
         n3 = le - lb
         For i = 1 To n3
-            x1 = h(lb + i - 1)
-            h(i) = x1
+            h(i) = h(lb + i - 1)
         Next
         Wmean = 0
         For i = 1 To n3
@@ -225,15 +224,13 @@ Public Class Form1
         For i = 1 To k1
             'find the time that go through mean water level going up
             t0 = Wmean - h(pz(i) - 1)
-            m1 = h(pz(i))
-            m2 = m1 - Wmean
+            m2 = h(pz(i)) - Wmean
             ' Linear interpolation between samples pz(i)-1 and pz(i) gives the crossing time in
             ' sample units. Example: 0.2 below the mean, then 0.6 above, gives t1 = pz(i) - 0.75.
             t1 = pz(i) - m2 / (t0 + m2)
             'find the time that go through mean water level going down
             t0 = Wmean - h(pz(i + 1) - 1)
-            m1 = h(pz(i + 1))
-            m2 = m1 - Wmean
+            m2 = h(pz(i + 1)) - Wmean
             ' Same interpolation at the next upcrossing, so t2 - t1 spans one zero-upcrossing
             ' wave.
             t2 = pz(i + 1) - m2 / (t0 + m2)
