@@ -98,7 +98,7 @@ Public Class Form1
         ' Rounds n up past the next multiple of 100. 3456 gives 3500, and 3400 also gives 3500.
         vTime = (Int(n / 100) + 1) * 100
         For i = 1 To vTime Step 100
-            g1.DrawLine(pen, i, 0, i, vPicH)
+            g1.DrawLine(pen, i, vYsP, i, vPicH)
             g1.DrawLine(pen, i + 50, vPicH - 15, i + 50, vPicH) 'y-50~100
         Next i
 
